@@ -68,6 +68,14 @@ Public Class Dialog1
 
 
     End Sub
+
+    Private Sub PictureBox1_MouseMove(ByVal sender As Object, ByVal e As MouseEventArgs)
+        ' While the left button is held, rect spans ptStart and the cursor, whichever way it moves.
+        If e.Button = MouseButtons.Left Then
+            ptEnd = e.Location
+            rect = New Rectangle(Math.Min(ptStart.X, ptEnd.X), Math.Min(ptStart.Y, ptEnd.Y), Math.Abs(ptEnd.X - ptStart.X), Math.Abs(ptEnd.Y - ptStart.Y))
+        End If
+    End Sub
     Private Sub Speichern01()
 
         Dim aa As Integer
