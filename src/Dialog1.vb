@@ -407,6 +407,7 @@ Public Class Dialog1
     End Sub
 
     Private Sub Bild03ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bild03ToolStripMenuItem.Click
-
+        strImgFile = "bild\weichenansteuerung_03.gif"
+        laden_test01()
     End Sub
 End Class

@@ -719,9 +719,9 @@ Public Class Form1
     End Function
 
     Private Sub CheckBox4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox4.Click
-        ' A click only refreshes the box from DSR, overwriting the user's toggle. Checked means
-        ' DSR is low.
-        If SerialPort0.DsrHolding Then CheckBox4.Checked = False Else CheckBox4.Checked = True
+        ' A click only refreshes the box from CD, overwriting the user's toggle. Checked means
+        ' CD is low.
+        If SerialPort0.CDHolding Then CheckBox4.Checked = False Else CheckBox4.Checked = True
     End Sub
 
     Private Sub CheckBox5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox5.Click
@@ -729,7 +729,7 @@ Public Class Form1
     End Sub
 
     Private Sub CheckBox6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox6.Click
-
+        If SerialPort0.DsrHolding Then CheckBox6.Checked = False Else CheckBox6.Checked = True
     End Sub
 
     Private Sub PictureBox1x_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBox1.DoubleClick
