@@ -58,6 +58,7 @@ Public Class Dialog1Tests
         Dim f As Form1 = Start()
         Raise(Box(f, 1), "Click")
         Raise(Box(f, 3), "Click")
+        Assert.Equal("bild\bild3e.bmp gefunden", f.TextBox3.Text)
         Assert.Equal("0   3", Dialog.Label1.Text)
         Assert.Equal("bild\bild3e.bmp gefunden", Dialog.TextBox3.Text)
         Assert.NotNull(Dialog.PictureBox6.Image)

@@ -43,11 +43,9 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub SwitchingOffShowsTheEPictureAndAMissingOneIsReported()
+    Public Sub AMissingPictureIsReported()
         Dim f As Form1 = Start()
         Raise(Box(f, 1), "Click")
-        Raise(Box(f, 2), "Click")
-        Assert.Equal("bild\bild2e.bmp gefunden", f.TextBox3.Text)
         Raise(Box(f, 12), "Click")
         Assert.Equal("bild\bild12a.bmp nicht gefunden", f.TextBox3.Text)
     End Sub
