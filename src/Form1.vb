@@ -210,8 +210,8 @@ Public Class Form1
         For i = 1 To auszahlstring
             zeichen = CChar(Mid(ausstring, i, 1))
             If CStr(zeichen) = "1" Then
-                cbo(i).Checked = False
-            Else : cbo(i).Checked = True
+                cbo(i).Checked = True
+            Else : cbo(i).Checked = False
             End If
         Next i
 
@@ -222,14 +222,16 @@ Public Class Form1
         SerialPort0.DtrEnable = False
         SerialPort0.RtsEnable = False
         ausstring = TextBox1.Text
+        ' The boxes now show ausstring, so the first click is compared with it.
+        ausstring_mov = ausstring
         'Checkboxen entsprechen dem string
 
         For i = 1 To auszahlstring ' aktivierung der Checkboxen abhängih  von der ersichen textbox            'lesen einstellige checkboxen
 
             zeichen = CChar(Mid(ausstring, i, 1))
             If CStr(zeichen) = "1" Then
-                cbo(i).Checked = False
-            Else : cbo(i).Checked = True
+                cbo(i).Checked = True
+            Else : cbo(i).Checked = False
             End If
         Next i
 
@@ -581,12 +583,15 @@ Public Class Form1
 
     Private Sub PictureBox3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox3.Click
         ' Toggles between 1 and 0. aaaa starts at 1, so the first click shows blocktest3e.bmp.
+        Dim alt As Image = PictureBox3.Image
         aaaa = aaaa Xor 1
         If aaaa = 1 Then
             PictureBox3.Image = Image.FromFile("bild\blocktest3a.bmp")
         Else
             PictureBox3.Image = Image.FromFile("bild\blocktest3e.bmp")
         End If
+        ' The picture shown before is released, and with it its file.
+        If alt IsNot Nothing Then alt.Dispose()
     End Sub
     Private Sub Form1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
         MsgBox("Sie haben A gedrückt!")
@@ -655,10 +660,12 @@ Public Class Form1
         ' a longer string.
         xstring = "1111111111111111111111111111111111111111111111111"
         For i = 1 To auszahlstring
-            ' Setting Checked raises no Click, so ausstring, ausstring_mov and TextBox1 keep their
-            ' old values.
+            ' Setting Checked raises no Click, so TextBox1 (and through it ausstring) and
+            ' ausstring_mov are set below.
             cbo(i).Checked = True  'muß ein <- bit sein
         Next i
+        TextBox1.Text = Mid(xstring, 1, auszahlstring)
+        ausstring_mov = ausstring
         SendSerialData4094(Mid(xstring, 1, auszahlstring))
     End Sub
     Private Sub allesein()
@@ -667,6 +674,8 @@ Public Class Form1
         For i = 1 To auszahlstring
             cbo(i).Checked = False  'muß ein <- bit sein
         Next i
+        TextBox1.Text = Mid(xstring, 1, auszahlstring)
+        ausstring_mov = ausstring
         SendSerialData4094(Mid(xstring, 1, auszahlstring))
     End Sub
     Public Function ausg_str(ByVal taste As Char) As Integer

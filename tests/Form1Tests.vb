@@ -13,8 +13,8 @@ Public Class Form1Tests
         Assert.Equal({"Warnung", "Warnung"}, Captions)
         Assert.Equal(Default40, f.TextBox1.Text)
         Assert.Equal(40, f.GroupBox2.Controls.OfType(Of CheckBox).Count())
-        Assert.True(Box(f, 8).Checked)
-        Assert.False(Box(f, 9).Checked)
+        Assert.False(Box(f, 8).Checked)
+        Assert.True(Box(f, 9).Checked)
         Assert.Equal(8, f.GroupBox1.Controls.OfType(Of RadioButton).Count())
         Assert.Equal(New Size(64, 36), f.PictureBox1.Image.Size)
     End Sub
@@ -30,10 +30,8 @@ Public Class Form1Tests
     Public Sub ClickingABoxSendsTheNewStringAndShowsItsPicture()
         Dim f As Form1 = Start()
         Raise(Box(f, 7), "Click")
-        Assert.Equal("1111110100000000111111110000000011110000", f.TextBox1.Text)
-        Raise(Box(f, 7), "Click")
-        Assert.Equal("1111111100000000111111110000000011110000", f.TextBox1.Text)
-        Assert.Equal({"com2 4094: 1111110100000000111111110000000011110000", "com2 4094: " & f.TextBox1.Text}, Sent())
+        Assert.Equal("0000001011111111000000001111111100001111", f.TextBox1.Text)
+        Assert.Equal({"com2 4094: " & f.TextBox1.Text}, Sent())
         Assert.Equal("7", f.Label1.Text)
         Assert.Equal("bild\bild7a.bmp gefunden", f.TextBox3.Text)
         Assert.NotNull(f.PictureBox2.Image)
@@ -45,9 +43,8 @@ Public Class Form1Tests
     <Fact>
     Public Sub AMissingPictureIsReported()
         Dim f As Form1 = Start()
-        Raise(Box(f, 1), "Click")
         Raise(Box(f, 12), "Click")
-        Assert.Equal("bild\bild12a.bmp nicht gefunden", f.TextBox3.Text)
+        Assert.Equal("bild\bild12e.bmp nicht gefunden", f.TextBox3.Text)
     End Sub
 
     <Fact>
@@ -74,24 +71,27 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub AllOnAndAllOffSetEveryBox()
+    Public Sub AllOnAndAllOffSetEveryBoxAndTheStringThatFollows()
         Dim f As Form1 = Start()
         Raise(f.Button3, "Click")
         Assert.True(f.GroupBox2.Controls.OfType(Of CheckBox).All(Function(c) c.Checked))
+        Raise(Box(f, 12), "Click")
+        Assert.Equal("12", f.Label1.Text)
         Raise(f.Button4, "Click")
         Assert.True(f.GroupBox2.Controls.OfType(Of CheckBox).All(Function(c) Not c.Checked))
-        Assert.Equal({"com2 4094: " & New String("1"c, 40), "com2 4094: " & New String("0"c, 40)}, Sent())
+        Raise(f.Button1, "Click")
+        Assert.Equal({"com2 4094: " & New String("1"c, 40), "com2 4094: " & New String("1"c, 11) & "0" & New String("1"c, 28), "com2 4094: " & New String("0"c, 40), "com2 4094: " & New String("0"c, 40)}, Sent())
     End Sub
 
     <Fact>
     Public Sub KeysToggleBoxes()
         Dim f As Form1 = Start()
         Raise(f.TextBox5, "KeyPress", New KeyPressEventArgs("7"c))
-        Assert.False(Box(f, 7).Checked)
+        Assert.True(Box(f, 7).Checked)
         f.TextBox6.Text = "12"
         Raise(f.TextBox6, "KeyPress", New KeyPressEventArgs(Chr(13)))
-        Assert.True(Box(f, 12).Checked)
-        Assert.Equal("1111110100010000111111110000000011110000", f.TextBox1.Text)
+        Assert.False(Box(f, 12).Checked)
+        Assert.Equal("0000001011101111000000001111111100001111", f.TextBox1.Text)
         Assert.Equal(2, Sent().Length)
     End Sub
 
@@ -99,8 +99,8 @@ Public Class Form1Tests
     Public Sub KeyRules()
         Dim f As Form1 = Start()
         Raise(f.TextBox5, "KeyPress", New KeyPressEventArgs("A"c))
-        Assert.True(Box(f, 17).Checked = False AndAlso Box(f, 16).Checked = False)
-        Assert.Equal("1111111100000000011111110000000011110000", f.TextBox1.Text)
+        Assert.True(Box(f, 17).Checked AndAlso Box(f, 16).Checked)
+        Assert.Equal("0000000011111111100000001111111100001111", f.TextBox1.Text)
         Raise(f.TextBox5, "KeyPress", New KeyPressEventArgs("0"c))
         Raise(f.TextBox5, "KeyPress", New KeyPressEventArgs("Y"c))
         f.TextBox6.Text = "45"
