@@ -16,8 +16,9 @@ Public Class Dialog1
 
     Private Sub PictureBox3_MouseMove(ByVal sender As Object, ByVal e As MouseEventArgs) Handles PictureBox3.MouseMove
         If isTracking Then
-            ' MousePosition is in screen coordinates, while Location is relative to the form.
-            PictureBox3.Location = MousePosition
+            ' MousePosition is in screen coordinates, so it is turned into the form's own before it
+            ' becomes Location; the box's corner follows the cursor.
+            PictureBox3.Location = PointToClient(MousePosition)
 
 
         End If
@@ -33,8 +34,8 @@ Public Class Dialog1
 
     Private Sub PictureBox1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseUp
         ' Crops the current rect out of PictureBox1's image and shows the result in PictureBox2,
-        ' which resizes to it through AutoSize.
-        If (ptStart.X <= ptEnd.X) Or (ptStart.Y <= ptEnd.Y) Then PictureBox2.Image = GetPicturePart(PictureBox1.Image, rect)
+        ' which resizes to it through AutoSize. A selection without width or height cuts nothing.
+        If ((ptStart.X <= ptEnd.X) Or (ptStart.Y <= ptEnd.Y)) And rect.Width > 0 And rect.Height > 0 Then PictureBox2.Image = GetPicturePart(PictureBox1.Image, rect)
 
     End Sub
 
@@ -81,8 +82,8 @@ Public Class Dialog1
         Dim aa As Integer
         aa = bytewert
         bmap = PictureBox2.Image
-        ' With bytewert 7 this gives "bild\bild7.bmp". The name carries no letter suffix.
-        strImgFile = ("bild\bild" & aa) & ".bmp"
+        ' With bytewert 7 and ae "a" this gives "bild\bild7a.bmp", the name that laden_test loads.
+        strImgFile = ("bild\bild" & aa & ae) & ".bmp"
 
         message01()
 
@@ -109,7 +110,7 @@ Public Class Dialog1
         ' Nothing is written unless the user answers Yes.
         If (MessageBox.Show("Bild speichern als " + strImgFile + " ?", "Bild speichern?", _
             MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes) Then
-            bmap.Save(strImgFile)
+            bmap.Save(strImgFile, Imaging.ImageFormat.Bmp)
             MessageBox.Show("Bild wurde gespeichert als " & aa, "Bild wurde gespeichert", MessageBoxButtons.OK, _
        MessageBoxIcon.Information)
             If (MessageBox.Show("Bilddatei mit dem Standardprogramm öffnen?", _
@@ -192,7 +193,8 @@ Public Class Dialog1
     Private i As Integer
 
     Private zeichen As Char
-    Private ae As Char
+    ' Label1 sets "a" or "e"; until then a saved cut gets "e".
+    Private ae As Char = "e"
     Dim pic As Button
     Dim isTracking As Boolean
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click

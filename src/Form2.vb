@@ -33,5 +33,6 @@ Public Class Form2
                 y += 50
             End If
         Next
+        g.Dispose()
     End Sub
 End Class

@@ -22,10 +22,11 @@ Public Class Dialog1Tests
     End Sub
 
     <Fact>
-    Public Sub DraggingUpAndLeftCutsNothing()
+    Public Sub DraggingUpAndLeftOrAlongALineCutsNothing()
         Dialog.Show()
         Dim before As Image = Dialog.PictureBox2.Image
         Drag(Dialog, New Point(40, 30), New Point(10, 10))
+        Drag(Dialog, New Point(10, 10), New Point(20, 10))
         Assert.Same(before, Dialog.PictureBox2.Image)
     End Sub
 
@@ -40,16 +41,18 @@ Public Class Dialog1Tests
     End Sub
 
     <Fact>
-    Public Sub DoubleClickSavesTheCut()
+    Public Sub DoubleClickSavesTheCutAsTheThumbnailOfTheLabelsNumber()
         Dialog.Show()
+        Dialog.Label1.Text = "1   5"
         Drag(Dialog, New Point(0, 20), New Point(8, 4))
         Answer("Yes", "OK", "No")
         Try
             Raise(Dialog.PictureBox2, "DoubleClick")
             Assert.Equal({"Bild speichern?", "Bild wurde gespeichert", "Bilddatei öffnen?"}, Captions)
-            Assert.Equal(New Size(8, 16), Image.FromFile("bild\bild255.bmp").Size)
+            Dialog.Label1.Text = "1   05"
+            Assert.Equal(New Size(8, 16), Dialog.PictureBox8.Image.Size)
         Finally
-            File.Delete("bild\bild255.bmp")
+            File.Delete("bild\bild5a.bmp")
         End Try
     End Sub
 
@@ -96,7 +99,7 @@ Public Class Dialog1Tests
         Assert.Equal(New Point(60, 56), Dialog.Button1.Location)
         Raise(Dialog.PictureBox3, "MouseDown", New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0))
         Raise(Dialog.PictureBox3, "MouseMove", New MouseEventArgs(MouseButtons.Left, 0, 2, 2, 0))
-        Assert.Equal(Control.MousePosition, Dialog.PictureBox3.Location)
+        Assert.Equal(Control.MousePosition, Dialog.PointToScreen(Dialog.PictureBox3.Location))
         Dim d As Dialog1 = Dialog
         Raise(d.OK_Button, "Click")
         Assert.Equal(DialogResult.OK, d.DialogResult)
