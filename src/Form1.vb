@@ -77,7 +77,9 @@ Public Class Form1
         GroupBox2.Visible = True
         GroupBox3.Visible = True
         GroupBox4.Visible = True
+        Dim alt As Image = PictureBox1.Image
         PictureBox1.Image = Image.FromFile("bild\n_bahn.gif")
+        If alt IsNot Nothing Then alt.Dispose()
 
     End Sub
 
