@@ -60,9 +60,10 @@ Public Class Dialog1Tests
     Public Sub SwitchedOutputShowsItsPictureAndThumbnail()
         Dim f As Form1 = Start()
         Raise(Box(f, 3), "Click")
-        Assert.Equal("bild\bild3a.bmp gefunden", f.TextBox3.Text)
-        Assert.Equal("1   3", Dialog.Label1.Text)
-        Assert.Equal("bild\bild3a.bmp gefunden", Dialog.TextBox3.Text)
+        Raise(Box(f, 3), "Click")
+        Assert.Equal("bild\bild3e.bmp gefunden", f.TextBox3.Text)
+        Assert.Equal("0   3", Dialog.Label1.Text)
+        Assert.Equal("bild\bild3e.bmp gefunden", Dialog.TextBox3.Text)
         Assert.NotNull(Dialog.PictureBox6.Image)
         Assert.Null(Dialog.PictureBox7.Image)
     End Sub
