@@ -336,15 +336,12 @@ Public Class Dialog1
         newPos.Y = System.Windows.Forms.Cursor.Position.Y - 1
         System.Windows.Forms.Cursor.Position = newPos
     End Sub
-    ''' <summary>
-    ''' Despite the name, this runs on Click.
-    ''' </summary>
-    Private Sub Button1_MouseMove(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
 
         Button1.Location = New Point(60, 56)
     End Sub
 
-    Private Sub Button1_MouseMove1(ByVal sender As System.Object, _
+    Private Sub Button1_MouseMove(ByVal sender As System.Object, _
  ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button1.MouseMove
 
         Button1.Location = New Point(160, 56)

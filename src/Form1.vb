@@ -422,7 +422,7 @@ Public Class Form1
     ''' read is bit 0. Example: CD high only on the first and third reads gives "10100000" in
     ''' TextBox4 and DEZ 5, HEX 5.
     ''' </summary>
-    Private Sub EmpfangSerialData4094()
+    Private Sub EmpfangSerialData4021()
         Dim antwortstr As String
         Dim antwortzahl As Integer
         Dim i, [sbyte] As Integer
@@ -484,7 +484,7 @@ Public Class Form1
         SendSerialData4094(ausstring)
     End Sub
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        EmpfangSerialData4094()
+        EmpfangSerialData4021()
 
     End Sub
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
@@ -787,7 +787,7 @@ Public Class Form1
         End If
         Button11.Text = texx & timerwert
         If texx = "EIN   " Then
-            EmpfangSerialData4094()
+            EmpfangSerialData4021()
         End If
 
     End Sub
