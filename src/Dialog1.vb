@@ -220,7 +220,7 @@ Public Class Dialog1
         bytewert = 255
 
 
-        SetFormPositionx()
+        SetFormPosition()
 
 
     End Sub
@@ -348,7 +348,7 @@ Public Class Dialog1
     End Sub
 
 
-    Private Sub B2x(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B2.Click
+    Private Sub B2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B2.Click
         ' Any height other than 165 collapses the form. The form starts taller than 165, so the
         ' first click reduces it.
         If Me.Height = 165 Then
@@ -367,7 +367,7 @@ Public Class Dialog1
 
     End Sub
    
-    Private Sub SetFormPositionx()
+    Private Sub SetFormPosition()
 
 
         Dim formposition As Size = Me.Size

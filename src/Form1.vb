@@ -19,7 +19,7 @@ Public Class Form1
     Dim bildnr, biteinaus As Integer 'bildnr bestimmt den aufbau
     Dim ae As Char 'einschalt bild = ae
     Dim value As Boolean = My.Computer.FileSystem.FileExists(strImgFile)
-    Private aaaa As Byte = 1
+    Private blocktest_bit As Byte = 1
     Public Sub SendSerialData01xxxx(ByVal data As String)
 
         ' Opens COM1 at 2400 baud for this one write and closes it at End Using. Code page 1252
@@ -425,12 +425,12 @@ Public Class Form1
     Private Sub EmpfangSerialData4021()
         Dim antwortstr As String
         Dim antwortzahl As Integer
-        Dim i, [sbyte] As Integer
-        [sbyte] = 8
+        Dim i, bitanzahl As Integer
+        bitanzahl = 8
         If True Then
             antwortstr = ""
             antwortzahl = 0
-            For i = 1 To [sbyte]
+            For i = 1 To bitanzahl
                 If SerialPort0.CDHolding Then
                     antwortstr = antwortstr & "1"
                     antwortzahl = antwortzahl + 2 ^ (i - 1)
@@ -584,10 +584,10 @@ Public Class Form1
 
 
     Private Sub PictureBox3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox3.Click
-        ' Toggles between 1 and 0. aaaa starts at 1, so the first click shows blocktest3e.bmp.
+        ' Toggles between 1 and 0. blocktest_bit starts at 1, so the first click shows blocktest3e.bmp.
         Dim alt As Image = PictureBox3.Image
-        aaaa = aaaa Xor 1
-        If aaaa = 1 Then
+        blocktest_bit = blocktest_bit Xor 1
+        If blocktest_bit = 1 Then
             PictureBox3.Image = Image.FromFile("bild\blocktest3a.bmp")
         Else
             PictureBox3.Image = Image.FromFile("bild\blocktest3e.bmp")
@@ -598,7 +598,7 @@ Public Class Form1
     Private Sub Form1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
         MsgBox("Sie haben A gedrückt!")
     End Sub
-    Private Sub Test(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox1.KeyPress
+    Private Sub TextBox1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox1.KeyPress
         Dim Taste As Char
         Taste = e.KeyChar()
         Select Case Taste
@@ -609,7 +609,7 @@ Public Class Form1
         End Select
     End Sub
 
-    Private Sub Test01(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox5.KeyPress
+    Private Sub TextBox5_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox5.KeyPress
         Dim Taste As Char
         Taste = e.KeyChar()
         Select Case Taste
@@ -625,7 +625,7 @@ Public Class Form1
         TextBox3.ForeColor = Color.Red
         TextBox2.Text = "Hier müssen werte von 1-40 eingegeben mit Enter bestätigr noch Fehler"
     End Sub
-    Private Sub Test02(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox6.KeyPress
+    Private Sub TextBox6_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox6.KeyPress
         Dim Taste As Char
         Taste = e.KeyChar()
 
@@ -743,11 +743,11 @@ Public Class Form1
         If SerialPort0.DsrHolding Then CheckBox6.Checked = False Else CheckBox6.Checked = True
     End Sub
 
-    Private Sub PictureBox1x_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBox1.DoubleClick
+    Private Sub PictureBox1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBox1.DoubleClick
         Dialog1.Show()
     End Sub
 
-    Private Sub B2x(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B2.Click
+    Private Sub B2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B2.Click
 
         ' Exact match on 440. Any other height, including the starting size, switches to the small
         ' 410 x 440 layout.
@@ -780,7 +780,7 @@ Public Class Form1
     ''' Input is polled only while texx is exactly "EIN   " with three trailing spaces, and
     ''' Button11_Click must use the same string.
     ''' </summary>
-    Private Sub Timer1_Tick1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         timerwert = timerwert + 1
         If timerwert > 99 Then
             timerwert = 1

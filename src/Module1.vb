@@ -23,10 +23,10 @@ Module Module1
         Return ByteBuffer
     End Function
 
-    Public Function Sring_zuordnung_(ByVal ausgabe As String) As String
+    Public Function String_zuordnung(ByVal ausgabe As String) As String
 
         ' Returns "12345" whatever ausgabe holds.
-        Sring_zuordnung_ = ("12345")
+        String_zuordnung = ("12345")
 
 
     End Function
