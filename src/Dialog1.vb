@@ -79,55 +79,43 @@ Public Class Dialog1
     End Sub
     Private Sub Speichern01()
 
-        Dim aa As Integer
-        aa = bytewert
         bmap = PictureBox2.Image
         ' With bytewert 7 and ae "a" this gives "bild\bild7a.bmp", the name that laden_test loads.
-        strImgFile = ("bild\bild" & aa & ae) & ".bmp"
+        strImgFile = "bild\bild" & bytewert & ae & ".bmp"
 
         message01()
 
     End Sub
     Private Sub hatnichtgeklappt()
-        Dim n As PictureBox
-        n = PictureBox3
 
 
-        wertY = n.Location.Y
-        wertX = n.Location.X
-        hoch = n.Height
-        breite = n.Width
-
-
-        n = Nothing
+        wertY = PictureBox3.Location.Y
+        wertX = PictureBox3.Location.X
+        hoch = PictureBox3.Height
+        breite = PictureBox3.Width
     End Sub
     Private Sub message01()
-        Dim aa As Byte
-        aa = bytewert
 
 
-        Dim n As System.Diagnostics.Process
         ' Nothing is written unless the user answers Yes.
         If (MessageBox.Show("Bild speichern als " + strImgFile + " ?", "Bild speichern?", _
             MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes) Then
             bmap.Save(strImgFile, Imaging.ImageFormat.Bmp)
-            MessageBox.Show("Bild wurde gespeichert als " & aa, "Bild wurde gespeichert", MessageBoxButtons.OK, _
+            MessageBox.Show("Bild wurde gespeichert als " & bytewert, "Bild wurde gespeichert", MessageBoxButtons.OK, _
        MessageBoxIcon.Information)
             If (MessageBox.Show("Bilddatei mit dem Standardprogramm öffnen?", _
                 "Bilddatei öffnen?", MessageBoxButtons.YesNo, _
                 MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes) Then
                 'Bilddatei öffnen, falls der Nutzer "Ja" geklickt hat.
-                n = System.Diagnostics.Process.Start(strImgFile)
+                System.Diagnostics.Process.Start(strImgFile)
             End If
         End If
     End Sub
 
     Private Sub Speichern()
 
-        Dim aa As Integer
-        aa = bytewert
         bmap = PictureBox2.Image
-        strImgFile = ("C:\aaaa\bild" & aa) & ".bmp"
+        strImgFile = "C:\aaaa\bild" & bytewert & ".bmp"
 
         message01()
 
@@ -231,8 +219,8 @@ Public Class Dialog1
     Private Sub laden()
         ' Bytewert vom Label1 geben
         Dim nummer As Integer
-        nummer = (bytewert)
-        strImgFile = "bild\bild" & (nummer) & (ae) & ".bmp"
+        nummer = bytewert
+        strImgFile = "bild\bild" & nummer & ae & ".bmp"
         Select Case nummer
             Case 1
                 PictureBox4.Image = Image.FromFile(strImgFile)
@@ -261,7 +249,6 @@ Public Class Dialog1
             Case Else
 
         End Select
-        Dim ua As Integer
     End Sub
     Private Sub laden_test01()
 
@@ -285,7 +272,7 @@ Public Class Dialog1
 
         ' The path is relative to the working directory. The file is checked first, so a missing
         ' file is only reported in TextBox3.
-        strImgFile = "bild\bild" & bytewert & (ae) & ".bmp"
+        strImgFile = "bild\bild" & bytewert & ae & ".bmp"
 
         If My.Computer.FileSystem.FileExists(strImgFile) Then
             TextBox3.Text = strImgFile & " gefunden"
@@ -370,7 +357,6 @@ Public Class Dialog1
     Private Sub SetFormPosition()
 
 
-        Dim formposition As Size = Me.Size
         ' The single Integer constructor takes X from the low 16 bits and Y from the high 16 bits,
         ' so 420 places the form at (420, 0).
         Me.Location = New Point(420)

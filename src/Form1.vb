@@ -97,8 +97,6 @@ Public Class Form1
     End Sub
     Private Sub SetFormPosition()
 
-        Dim groesse As Size
-        groesse = Me.Size
         ' Point(Integer) takes X from the low 16 bits and Y from the high 16 bits, so 0 is the
         ' screen's top-left corner.
         Me.Location = New Drawing.Point(0)
@@ -211,7 +209,7 @@ Public Class Form1
 
         For i = 1 To auszahlstring
             zeichen = CChar(Mid(ausstring, i, 1))
-            If CStr(zeichen) = "1" Then
+            If zeichen = "1" Then
                 cbo(i).Checked = True
             Else : cbo(i).Checked = False
             End If
@@ -231,7 +229,7 @@ Public Class Form1
         For i = 1 To auszahlstring ' aktivierung der Checkboxen abhängih  von der ersichen textbox            'lesen einstellige checkboxen
 
             zeichen = CChar(Mid(ausstring, i, 1))
-            If CStr(zeichen) = "1" Then
+            If zeichen = "1" Then
                 cbo(i).Checked = True
             Else : cbo(i).Checked = False
             End If
@@ -260,14 +258,11 @@ Public Class Form1
     End Sub
 
     Private Sub laden() 'Bilder Namen
-        Dim pic As Integer
-
-        pic = bildnr
         strImgFile = "bild\bild" & bildnr & ae & ".bmp"
         If biteinaus = 2 Then
             strImgFile = "bild" & bildnr & ".bmp"
         End If
-        Select Case pic
+        Select Case bildnr
             Case Is = 1
 
                 PictureBox1.Image = Image.FromFile(strImgFile)
@@ -306,7 +301,7 @@ Public Class Form1
         biteinaus = 0
         ' A '1' selects the "a" picture and anything else the "e" picture. For example, box 7
         ' switched to 1 loads bild\bild7a.bmp.
-        If CStr(zeichen) = "1" Then
+        If zeichen = "1" Then
             ae = "a"
         Else : ae = "e"
         End If
@@ -339,9 +334,9 @@ Public Class Form1
         'siehe str_ausg()
         zeichen = CChar(Mid(ausstring, zahl, 1))
 
-        If CStr(zeichen) = "0" Then
+        If zeichen = "0" Then
             char_als_bild = "1"
-        Else : If CStr(zeichen) = "1" Then
+        Else : If zeichen = "1" Then
             char_als_bild = "0"
         End If
         End If
@@ -455,13 +450,11 @@ Public Class Form1
     ''' takes 40 pulses. Only '1' raises DTR; every other character sends 0.
     ''' </summary>
     Public Sub SendSerialData4094(ByVal data As String)
-        Dim ausgabe As String
         Dim i As Integer
         Dim zeiche As Char
-        ausgabe = data
         For i = 1 To auszahlstring
-            zeiche = CChar(Mid(ausgabe, i, 1))
-            If CStr(zeiche) = "1" Then
+            zeiche = CChar(Mid(data, i, 1))
+            If zeiche = "1" Then
                 SerialPort0.DtrEnable = True
             Else
                 SerialPort0.DtrEnable = False
@@ -537,7 +530,7 @@ Public Class Form1
         End If
         For i = 1 To Wert.Length
             zeichen = CChar(Mid(Wert, i, 1))
-            If CStr(zeichen) = "1" Or CStr(zeichen) = "0" Then
+            If zeichen = "1" Or zeichen = "0" Then
             Else
                 errz = "      Falsche zeichen im string"
                 Wert = ausstring
@@ -683,14 +676,13 @@ Public Class Form1
     Public Function ausg_str(ByVal taste As Char) As Integer
         Dim zeiche As String
         Dim zeichen As Char
-        Dim bb As Byte
         Dim nr As Integer
         zeiche = "0"
-        If CStr(zeichen) = "0" Then  'schieberegister an pin 10 =1 bzw 5 volt siehe eingangbedingug
+        If zeichen = "0" Then  'schieberegister an pin 10 =1 bzw 5 volt siehe eingangbedingug
             zeiche = "1"
             biteinaus = 0
         Else
-            If CStr(zeichen) = "1" Then
+            If zeichen = "1" Then
                 zeiche = "0"
                 biteinaus = 1
             End If
@@ -700,10 +692,9 @@ Public Class Form1
         nr = Asc(taste) - 48 'Taste von 0--40
         If nr < 1 Or nr > auszahlstring Then
         Else
-            bb = nr
-            If cbo(bb).Checked = False Then
-                cbo(bb).Checked = True
-            Else : cbo(bb).Checked = False
+            If cbo(nr).Checked = False Then
+                cbo(nr).Checked = True
+            Else : cbo(nr).Checked = False
             End If
             ' Checked changed in code raises no Click, so check_aus is called here to send the new
             ' state.

@@ -20,7 +20,7 @@ Public Class Form2
                 Next
             Catch ex As Exception
                 ' A failing file ends the loop, so its slot and later ones stay Nothing.
-                MessageBox.Show(ex.Message.ToString, "Info")
+                MessageBox.Show(ex.Message, "Info")
             End Try
         End Sub
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
